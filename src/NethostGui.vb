@@ -95,7 +95,7 @@ Public Class NethostGui
     ''' User "admin", savecred on, Port on with 8000, Password off, Path C:\share gives: runas
     ''' /user:admin /savecred "nethostfs.exe -p 8000 C:\share"
     ''' </summary>
-    Private Sub AnyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Path.TextChanged, UserCheck.CheckStateChanged, User.TextChanged, SCCheck.CheckStateChanged, PortCheck.CheckStateChanged, PasswordCheck.CheckStateChanged, Port.TextChanged, Password.TextChanged
+    Private Sub AnyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Path.TextChanged, UserCheck.CheckedChanged, User.TextChanged, SCCheck.CheckedChanged, PortCheck.CheckedChanged, PasswordCheck.CheckedChanged, Port.TextChanged, Password.TextChanged
         Dim tmpstr As String = ""
 
         If UserCheck.Checked Then
