@@ -58,11 +58,11 @@ Public Class NethostGuiTests
 
     <Fact>
     Public Sub Start_ShowsCommandAndPresetFolders()
-        My.Computer.Registry.SetValue(Key, "B3PA", "/srv/three")
+        My.Computer.Registry.SetValue(Key, "B6PA", "/srv/six")
         Dim form = Open()
         Assert.Equal("CMD >> ", form.ToolStripStatusLabel3.Text)
         Assert.Equal("nethostfs.exe ", form.ToolStripStatusLabel4.Text)
-        Assert.Equal("/srv/three", form.TT1.GetToolTip(form.B3))
+        Assert.Equal("/srv/six", form.TT1.GetToolTip(form.B6))
         Assert.Equal("", form.TT1.GetToolTip(form.B1))
         Assert.Equal("", form.Path.Text)
     End Sub
