@@ -4,13 +4,13 @@
 ''' </summary>
 Public Class NethostGui
     Private Sub Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse.Click
-        FolderBrowserDialog1.ShowDialog()
-        ' The dialog result is not checked. On cancel, SelectedPath keeps its previous value, and
-        ' Path is set to that.
-        Path.Text = FolderBrowserDialog1.SelectedPath
-        ' After a folder is picked, the next preset button click saves the current fields into
-        ' that preset instead of loading it.
-        SaveMode.Checked = True
+        ' On cancel, Path and SaveMode stay as they were.
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            Path.Text = FolderBrowserDialog1.SelectedPath
+            ' After a folder is picked, the next preset button click saves the current fields into
+            ' that preset instead of loading it.
+            SaveMode.Checked = True
+        End If
     End Sub
 
     ''' <summary>

@@ -88,6 +88,10 @@ Public Class NethostGuiTests
     <Fact>
     Public Sub BrowseFolders_PutsChosenFolderAndTicksSaveMode()
         Dim form = Open()
+        form.Path.Text = "/srv/share"
+        ClickThroughDialog(form.Browse, False)
+        Assert.Equal("/srv/share", form.Path.Text)
+        Assert.False(form.SaveMode.Checked)
         Dim folder As String = IO.Path.GetTempPath().TrimEnd(IO.Path.DirectorySeparatorChar)
         form.FolderBrowserDialog1.SelectedPath = folder
         Assert.Equal("Browse For Folder", ClickThroughDialog(form.Browse, True))
