@@ -124,8 +124,13 @@ Public Class NethostGui
 
         End If
         ' The folder is always appended, even when it is empty. NethostStart_Click refuses to run
-        ' in that case.
-        tmpstr &= Path.Text
+        ' in that case. A folder with a space is quoted so the host gets it as one argument; inside
+        ' the quotes around the runas command, those quotes are escaped with a backslash.
+        If Path.Text.Contains(" ") Then
+            tmpstr &= If(UserCheck.Checked, "\""", """") & Path.Text & If(UserCheck.Checked, "\""", """")
+        Else
+            tmpstr &= Path.Text
+        End If
 
         If UserCheck.Checked Then
             tmpstr &= """" 'End shell

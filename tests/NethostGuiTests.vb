@@ -83,6 +83,8 @@ Public Class NethostGuiTests
         Assert.Equal("runas /user:admin ""nethostfs.exe -p 8000 /srv/share""", form.ToolStripStatusLabel4.Text)
         form.SCCheck.Checked = True
         Assert.Equal("runas /user:admin /savecred ""nethostfs.exe -p 8000 /srv/share""", form.ToolStripStatusLabel4.Text)
+        form.Path.Text = "/srv/my share"
+        Assert.Equal("runas /user:admin /savecred ""nethostfs.exe -p 8000 \""/srv/my share\""""", form.ToolStripStatusLabel4.Text)
     End Sub
 
     <Fact>
@@ -116,6 +118,12 @@ Public Class NethostGuiTests
         form.NethostStart.PerformClick()
         Assert.Equal({"runas: user=admin savecred=yes command=nethostfs.exe -p 8000 /srv/share",
                       "nethostfs.exe: folder=/srv/share port=8000 password="}, LogAfterLaunch(2))
+
+        IO.File.WriteAllText(StubsLog, "")
+        form.UserCheck.Checked = False
+        form.Path.Text = "/srv/my share"
+        form.NethostStart.PerformClick()
+        Assert.Equal({"nethostfs.exe: folder=/srv/my share port=8000 password="}, LogAfterLaunch(1))
     End Sub
 
     <Fact>
