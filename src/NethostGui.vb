@@ -18,18 +18,18 @@ Public Class NethostGui
     ''' shows an error and runs nothing.
     ''' </summary>
     Private Sub NethostStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NethostStart.Click
-        Dim branvillkor1 As Boolean
-        Dim branvillkor2, branvillkor3, branvillkor4 As Boolean
+        Dim pathOk As Boolean
+        Dim portOk, passwordOk, userOk As Boolean
         ' A folder is always required, since the command ends with it.
-        branvillkor1 = Path.Text <> ""
+        pathOk = Path.Text <> ""
         ' The port must be filled in only when PortCheck is ticked. When it is unticked, this
         ' condition is true whatever Port holds. The password and user checks below follow the
         ' same rule.
-        branvillkor2 = (Port.Text <> "" And PortCheck.Checked) Or PortCheck.Checked = False
-        branvillkor3 = (Password.Text <> "" And PasswordCheck.Checked) Or PasswordCheck.Checked = False
-        branvillkor4 = (User.Text <> "" And UserCheck.Checked) Or UserCheck.Checked = False
+        portOk = (Port.Text <> "" And PortCheck.Checked) Or PortCheck.Checked = False
+        passwordOk = (Password.Text <> "" And PasswordCheck.Checked) Or PasswordCheck.Checked = False
+        userOk = (User.Text <> "" And UserCheck.Checked) Or UserCheck.Checked = False
 
-        If branvillkor1 And branvillkor2 And branvillkor3 And branvillkor4 Then
+        If pathOk And portOk And passwordOk And userOk Then
             ' This runs exactly the text AnyChanged last wrote to the status label, so the label
             ' and the launched command always match. Shell returns without waiting for the host
             ' process to end.
