@@ -36,7 +36,7 @@ Partial Class NethostGui
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.PasswordCheck = New System.Windows.Forms.CheckBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.PasswordLabel = New System.Windows.Forms.Label()
         Me.Password = New System.Windows.Forms.TextBox()
         Me.B1 = New System.Windows.Forms.Button()
         Me.SaveMode = New System.Windows.Forms.CheckBox()
@@ -176,14 +176,14 @@ Partial Class NethostGui
         Me.PasswordCheck.Text = "Enable Password ?"
         Me.PasswordCheck.UseVisualStyleBackColor = True
         '
-        'Label1
+        'PasswordLabel
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(6, 71)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(47, 13)
-        Me.Label1.TabIndex = 17
-        Me.Label1.Text = "Passwd:"
+        Me.PasswordLabel.AutoSize = True
+        Me.PasswordLabel.Location = New System.Drawing.Point(6, 71)
+        Me.PasswordLabel.Name = "PasswordLabel"
+        Me.PasswordLabel.Size = New System.Drawing.Size(47, 13)
+        Me.PasswordLabel.TabIndex = 17
+        Me.PasswordLabel.Text = "Passwd:"
         '
         'Password
         '
@@ -301,7 +301,7 @@ Partial Class NethostGui
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.PasswordCheck)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.PasswordLabel)
         Me.Controls.Add(Me.Password)
         Me.Controls.Add(Me.SCCheck)
         Me.Controls.Add(Me.UserCheck)
@@ -343,7 +343,7 @@ Partial Class NethostGui
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents PasswordCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PasswordLabel As System.Windows.Forms.Label
     Friend WithEvents Password As System.Windows.Forms.TextBox
     Friend WithEvents B1 As System.Windows.Forms.Button
     Friend WithEvents SaveMode As System.Windows.Forms.CheckBox
